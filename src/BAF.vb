@@ -36,14 +36,12 @@ Module BAF
                 If Value < 1 Then
                     'Ограничение на нижней границе
                     FBasalArea = 1
-                End If
-                If Value > 60 Then
+                ElseIf Value > 60 Then
                     'Ограничение на верхней границе
                     FBasalArea = 60
                 Else
                     FBasalArea = Value
                 End If
-                FBasalArea = Value
             End Set
         End Property
         Public Property Spices() As Integer

@@ -87,8 +87,8 @@ Public Class HFTables
         Dim txt As String
         ' Cleared first so that a reload replaces the table rather than merging into it.
         FTable.Clear()
-        ' Any failing line ends loading, whether it has no ";", a bad number or a duplicate key.
-        ' Rows read before it remain, and the message goes only to the console.
+        ' A missing file or any failing line ends loading, whether it has no ";", a bad number or a
+        ' duplicate key. Rows read before it remain, and the error is passed on to the caller.
         Try
 
             Using sr As New StreamReader(FileName)
@@ -112,6 +112,7 @@ Public Class HFTables
             End Using
         Catch e As Exception
             Console.WriteLine(e.Message)
+            Throw
         End Try
     End Sub
 

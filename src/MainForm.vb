@@ -103,7 +103,11 @@ Public Class MainForm
 
         HFTableItem = New HFTables
         ' The table must be loaded before UpdateForm runs below.
-        HFTableItem.Load(TableName(0))
+        Try
+            HFTableItem.Load(TableName(0))
+        Catch ex As Exception
+            MsgBox("Ошибка загрузки таблицы: " & ex.Message, MsgBoxStyle.Critical)
+        End Try
         Calculator.HFTable = HFTableItem
 
         InitializeComponent()
@@ -170,7 +174,11 @@ Public Class MainForm
                     ' table does nothing.
                     If FormOptions.TableBox.SelectedIndex <> TableIndex Then
                         TableIndex = FormOptions.TableBox.SelectedIndex
-                        HFTableItem.Load(TableName(TableIndex))
+                        Try
+                            HFTableItem.Load(TableName(TableIndex))
+                        Catch ex As Exception
+                            MsgBox("Ошибка загрузки таблицы: " & ex.Message, MsgBoxStyle.Critical)
+                        End Try
                         UpdateForm()
                     End If
                 End If

@@ -31,13 +31,13 @@ Public Class RuleTests
     <Fact>
     Public Sub LoadReadsDecimalCommaReplacesAndStopsAtFailingLine()
         Dim table As New DeviceApplication1.HFTables
-        table.Load(TableFile("0-0-20;9,3", "1-0-20;x", "2-0-20;5"))
+        Assert.Throws(Of FormatException)(Sub() table.Load(TableFile("0-0-20;9,3", "1-0-20;x", "2-0-20;5")))
         Assert.Equal(9.3, table.NewHF(0, 20, 0))
         Assert.Equal(0, table.NewHF(2, 20, 0))
         table.Load(TableFile("1-0-20;4,5"))
         Assert.Equal(0, table.NewHF(0, 20, 0))
         Assert.Equal(4.5, table.NewHF(1, 20, 0))
-        table.Load(IO.Path.Combine(IO.Path.GetTempPath(), "missing.csv"))
+        Assert.Throws(Of IO.FileNotFoundException)(Sub() table.Load(IO.Path.Combine(IO.Path.GetTempPath(), "missing.csv")))
         Assert.Equal(0, table.NewHF(1, 20, 0))
     End Sub
 
