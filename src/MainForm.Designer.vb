@@ -17,7 +17,7 @@ Partial Public Class MainForm
     'This call is required by the Windows Form Designer.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
-        Me.Вы = New System.Windows.Forms.MainMenu()
+        Me.mainMenu1 = New System.Windows.Forms.MainMenu()
         Me.ExitMenu = New System.Windows.Forms.MenuItem()
         Me.BAFEdit = New System.Windows.Forms.NumericUpDown()
         Me.DBHLabel = New System.Windows.Forms.Label()
@@ -42,9 +42,9 @@ Partial Public Class MainForm
         Me.Label3 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
-        'Вы
+        'mainMenu1
         '
-        Me.Вы.MenuItems.Add(Me.ExitMenu)
+        Me.mainMenu1.MenuItems.Add(Me.ExitMenu)
         '
         'ExitMenu
         '
@@ -250,7 +250,7 @@ Partial Public Class MainForm
         Me.Controls.Add(Me.BAFEdit)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True
-        Me.Menu = Me.Вы
+        Me.Menu = Me.mainMenu1
         Me.Name = "MainForm"
         Me.Text = "Лесной Калькулятор"
         Me.ResumeLayout(False)
@@ -258,7 +258,7 @@ Partial Public Class MainForm
     End Sub
 #End Region
 
-    Private Вы As System.Windows.Forms.MainMenu
+    Private mainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents BAFEdit As System.Windows.Forms.NumericUpDown
     Friend WithEvents DBHLabel As System.Windows.Forms.Label
     Friend WithEvents HeightEdit As System.Windows.Forms.NumericUpDown
