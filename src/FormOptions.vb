@@ -6,7 +6,7 @@ Partial Public Class FormOptions
         Me.MaximizeBox = False
     End Sub
 
-    Public Sub SetValues(ByRef TableID As Integer)
+    Public Sub SetValues(ByVal TableID As Integer)
         ' Valid values are -1 to 8, one per TableBox item; other values throw
         ' ArgumentOutOfRangeException. A change of index raises SelectedIndexChanged, which
         ' refreshes Label2.

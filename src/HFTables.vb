@@ -81,9 +81,8 @@ Public Class HFTables
     End Function
     Public Sub Load(ByVal FileName As String)
         Dim hf As Double
-        Dim name As String
-        Dim name2 As String
-        Dim tmp() As String
+        Dim key As String
+        Dim fields() As String
         Dim txt As String
         ' Cleared first so that a reload replaces the table rather than merging into it.
         FTable.Clear()
@@ -93,19 +92,18 @@ Public Class HFTables
 
             Using sr As New StreamReader(FileName)
 
-                Dim culture = New Globalization.CultureInfo("ru-RU", True).NumberFormat
+                Dim numberFormat = New Globalization.CultureInfo("ru-RU", True).NumberFormat
                 ' Factors use a comma as decimal separator, so "12,5" reads as 12.5.
-                culture.NumberDecimalSeparator = ","
+                numberFormat.NumberDecimalSeparator = ","
 
                 Do
                     txt = sr.ReadLine
                     If txt Is Nothing Then Exit Do
                     ' Each line is "key;factor"; text after a second ";" is ignored.
-                    tmp = txt.Split(";")
-                    name = (tmp(0))
-                    name2 = tmp(1)
-                    hf = Convert.ToDouble(name2, culture)
-                    FTable.Add(name, hf)
+                    fields = txt.Split(";")
+                    key = fields(0)
+                    hf = Convert.ToDouble(fields(1), numberFormat)
+                    FTable.Add(key, hf)
                 Loop Until txt Is Nothing
                 sr.Close()
 

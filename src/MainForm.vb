@@ -161,10 +161,9 @@ Public Class MainForm
                 Try
                     ' Copies the text last shown in GrowingStock, so a zero stock is copied as
                     ' "-".
-                    Clipboard.SetDataObject(Stock.ToString())
+                    Clipboard.SetDataObject(Stock)
                 Catch ex As Exception
                     MsgBox("Ошибка копирования в буфер обмена", MsgBoxStyle.Critical)
-                Finally
                 End Try
             Case 1
                 FormOptions.TableBox.DropDownStyle = ComboBoxStyle.DropDownList
@@ -183,8 +182,8 @@ Public Class MainForm
                     End If
                 End If
             Case 2
-                MsgBox("Лесной Калькулятор." & Chr(13) & "Версия 1.2. © 2008-2010" & Chr(13) _
-                    & "Example Labs" & Chr(13) & "www.calc-tools.example", MsgBoxStyle.Information, "О программе")
+                MsgBox("Лесной Калькулятор." & vbCr & "Версия 1.2. © 2008-2010" & vbCr _
+                    & "Example Labs" & vbCr & "www.calc-tools.example", MsgBoxStyle.Information, "О программе")
         End Select
     End Sub
     ''' <summary>
